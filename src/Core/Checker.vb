@@ -1,0 +1,248 @@
+Imports System.IO
+Imports System.Net
+
+Namespace Core
+	Public Class Checker
+		Public Shared Threads As New ArrayList(32)
+		Public Shared CheckCount As Integer = 0
+		Public Shared AllFavesChecked As Boolean = False
+		Public Shared Abort As Boolean = False
+
+		''' <summary>
+		''' Runs on the UI thread and keeps it responsive with DoEvents until every favourite has
+		''' been claimed or Abort becomes True.
+		''' </summary>
+		Public Shared Sub Start()
+			Dim Done As Boolean = False
+			AllFavesChecked = False
+			Abort = False
+
+			SetupThreads()
+
+			Common.Forms.Main.tmrThreadStatus.Enabled = True
+			Do Until AllFavesChecked OrElse Abort
+				CheckFavourites()
+				Application.DoEvents()
+			Loop
+
+			' A final tick before the timer stops, so the thread list shows the last state.
+			Common.Forms.Main.tmrThreadStatus_Tick(Nothing, Nothing)
+			Common.Forms.Main.tmrThreadStatus.Enabled = False
+		End Sub
+
+		''' <summary>
+		''' Stopped threads cannot be restarted, so each is replaced by a new thread. Each Check
+		''' call handles one favourite, so this keeps the pool busy until none are left.
+		''' </summary>
+		Private Shared Sub CheckFavourites()
+			For Each TI As ThreadInfo In Threads
+				If TI.Thread.ThreadState = Threading.ThreadState.Unstarted Then
+					TI.Thread.Start()
+				Else
+					Try
+						If TI.Thread.ThreadState = Threading.ThreadState.Stopped Then
+							Dim NewThread As New Threader
+
+							TI.Thread = New Threading.Thread(AddressOf Core.Threader.Check)
+							TI.Thread.Start()
+							TI.Thread.Name = "Link Checker Thread"
+							TI.Thread.Priority = Threading.ThreadPriority.BelowNormal
+						End If
+					Catch ex As Exception
+					End Try
+				End If
+			Next
+
+			'cpu sleep
+			Threading.Thread.Sleep(80)
+		End Sub
+
+		''' <summary>
+		''' Builds the thread list and adds one row per thread to lvwThreads. Index is zero-based
+		''' and the row text one-based: with 10 threads the rows read "1" to "10" and Index runs 0
+		''' to 9.
+		''' </summary>
+		Private Shared Sub SetupThreads()
+			Dim ThreadCount As Integer
+			Dim ThreadLoop As Integer = 0
+			Dim I As Integer
+			Dim T As ThreadInfo
+			For Each T In Threads
+				T = Nothing
+			Next
+			Threads.Clear()
+
+			For I = 1 To Common.Settings.Connection.Threads
+				Dim NewThread As New Threader
+				Dim NewTI As New ThreadInfo
+				Dim Item As New ListViewItem
+
+				ThreadCount += 1
+				NewTI.Thread = New Threading.Thread(AddressOf Core.Threader.Check)
+				NewTI.Thread.Name = "Link Checker Thread #" + ThreadCount.ToString
+				NewTI.Thread.Priority = Threading.ThreadPriority.BelowNormal
+
+				Item.Text = ThreadCount.ToString
+				Item.SubItems.Add("")
+				Item.SubItems.Add("Idle")
+				Common.Forms.Main.lvwThreads.Items.Add(Item)
+				NewTI.Index = I - 1
+				NewTI.ListItem = Item
+				NewTI.Status = "Idle"
+
+				Threads.Add(NewTI)
+				ThreadLoop += 1
+			Next
+		End Sub
+
+		''' <summary>
+		''' Returns "" on success. On failure it returns the exception message without the
+		''' server-error prefix, e.g. "(404) Not Found.".
+		''' </summary>
+		Public Shared Function SendRequest(ByVal URL As String) As String
+			Dim FR As WebRequest = WebRequest.Create(URL)
+			Dim Response As HttpWebResponse
+
+			Try
+				Response = FR.GetResponse()
+			Catch ex As Exception
+				Return ex.Message.Replace("The remote server returned an error:", "").Trim
+			End Try
+
+			Dim RS As New StreamReader(Response.GetResponseStream)
+			Dim Line As String = RS.ReadLine
+
+			RS.Close()
+			Response.Close()
+
+			Return ""
+		End Function
+
+		Public Shared Sub AddResult(ByVal Favourite As FavouriteItem, ByVal Result As String)
+			Dim Item As New ListViewItem(Path.GetFileNameWithoutExtension(Favourite.Filename))
+
+			Item.SubItems.Add(Favourite.URL)
+			Item.SubItems.Add(Result)
+			Item.Tag = Favourite
+
+			Common.Forms.Main.lvwResults.Items.Add(Item)
+			Try
+				Item.EnsureVisible()
+			Catch ex As Exception
+			End Try
+		End Sub
+	End Class
+
+	Public Class Threader
+		''' <summary>
+		''' Claims the first unassigned favourite, checks it and exits. If none was left, it sets
+		''' AllFavesChecked, which ends the loop in Start.
+		''' </summary>
+		Public Shared Sub Check()
+			Dim FilesChecked As Boolean = False
+			Dim Result As String
+			Dim TI As ThreadInfo
+			For Each Favourite As FavouriteItem In Scanner.Favourites
+				If Favourite.Assigned = False Then
+					Favourite.Assigned = True
+					FilesChecked = True
+					For Each ThreadItem As ThreadInfo In Checker.Threads
+						If ThreadItem.Thread Is Threading.Thread.CurrentThread Then
+							ThreadItem.Status = "Checking"
+							ThreadItem.URL = Favourite.URL
+
+							TI = ThreadItem
+						End If
+					Next
+
+					Result = Checker.SendRequest(Favourite.URL)
+
+					' An empty result means the link worked, so only failures are listed.
+					If Result.Length > 0 Then
+						Checker.AddResult(Favourite, Result)
+					End If
+
+					For Each ThreadItem As ThreadInfo In Checker.Threads
+						If ThreadItem.Thread Is Threading.Thread.CurrentThread Then
+							ThreadItem.Status = "Done"
+							ThreadItem.URL = Favourite.URL
+
+							TI = ThreadItem
+						End If
+					Next
+					Checker.CheckCount += 1
+					Exit For
+				End If
+			Next
+			If FilesChecked = False Then Checker.AllFavesChecked = True
+		End Sub
+	End Class
+
+	Public Class ThreadInfo
+		Public Thread As Threading.Thread
+		Public Index As Integer = 0
+		Public ListItem As ListViewItem
+		Public Status As String = ""
+		Public URL As String = "???"
+	End Class
+
+	Public Class Scanner
+		Public Shared Favourites As New ArrayList(2048)
+
+		''' <summary>
+		''' Maximum is Count - 1, e.g. 50 links give 0 to 49. For an empty list it would be -1, so
+		''' it is left unchanged.
+		''' </summary>
+		Public Shared Sub UpdateGUI()
+			Common.Forms.Main.prgProgress.Value = 0
+			Common.Forms.Main.cmdCheck.Enabled = Favourites.Count > 0
+			If Favourites.Count > 0 Then
+				Common.Forms.Main.prgProgress.Maximum = Favourites.Count - 1
+			End If
+		End Sub
+
+		Public Shared Sub LoadIE()
+			Dim FavouriteSS As String = BiQubic.IO.Path.AppendBackSlash(Environment.GetFolderPath(Environment.SpecialFolder.Favorites))
+			Dim FoundFavourites As New ArrayList
+			Dim Favourite As String
+			Dim Favourite2 As String
+			Dim Item As FavouriteItem
+
+			Favourites.Clear()
+			Common.Forms.Main.labTotalLinks.Text = "Scanning..."
+			FoundFavourites = BiQubic.IO.Path.RecurseDirectory(FavouriteSS, "*.url")
+			FoundFavourites.Sort()
+			For Each Favourite In FoundFavourites
+				Favourite2 = BiQubic.IO.File.INI.ReadString("InternetShortcut", "URL", "", Favourite)
+				If Favourite2.Length > 0 AndAlso Favourite2.ToLower.StartsWith("http://") Then
+					Item = New FavouriteItem(Favourite, Favourite2)
+					Favourites.Add(Item)
+				End If
+			Next
+			' e.g. 1234 shows as "1,234".
+			Common.Forms.Main.labTotalLinks.Text = Format(Favourites.Count, "###,##0")
+		End Sub
+	End Class
+
+	Public Class FavouriteItem
+		Public Filename As String = ""
+		Public URL As String = ""
+		''' <summary>
+		''' Set once a worker thread has claimed this favourite, so no other thread checks it.
+		''' </summary>
+		Public Assigned As Boolean = False
+
+		Public Sub New()
+
+		End Sub
+
+		Public Sub New(ByVal Filename As String)
+			Me.Filename = Filename
+		End Sub
+
+		Public Sub New(ByVal Filename As String, ByVal URL As String)
+			Me.Filename = Filename
+			Me.URL = URL
+		End Sub
+	End Class
+End Namespace

@@ -16,6 +16,7 @@ Namespace Core
 			Dim Done As Boolean = False
 			AllFavesChecked = False
 			Abort = False
+			CheckCount = 0
 
 			SetupThreads()
 
@@ -44,9 +45,9 @@ Namespace Core
 							Dim NewThread As New Threader
 
 							TI.Thread = New Threading.Thread(AddressOf Core.Threader.Check)
-							TI.Thread.Start()
 							TI.Thread.Name = "Link Checker Thread"
 							TI.Thread.Priority = Threading.ThreadPriority.BelowNormal
+							TI.Thread.Start()
 						End If
 					Catch ex As Exception
 					End Try
@@ -71,6 +72,7 @@ Namespace Core
 				T = Nothing
 			Next
 			Threads.Clear()
+			Common.Forms.Main.lvwThreads.Items.Clear()
 
 			For I = 1 To Common.Settings.Connection.Threads
 				Dim NewThread As New Threader
@@ -190,19 +192,28 @@ Namespace Core
 		Public Shared Favourites As New ArrayList(2048)
 
 		''' <summary>
-		''' Maximum is Count - 1, e.g. 50 links give 0 to 49. For an empty list it would be -1, so
-		''' it is left unchanged.
+		''' Maximum is Count, e.g. 50 links give 0 to 50, as CheckCount reaches Count once every
+		''' link is checked. For an empty list it is left unchanged.
 		''' </summary>
 		Public Shared Sub UpdateGUI()
 			Common.Forms.Main.prgProgress.Value = 0
 			Common.Forms.Main.cmdCheck.Enabled = Favourites.Count > 0
 			If Favourites.Count > 0 Then
-				Common.Forms.Main.prgProgress.Maximum = Favourites.Count - 1
+				Common.Forms.Main.prgProgress.Maximum = Favourites.Count
 			End If
 		End Sub
 
+		''' <summary>
+		''' Windows names the favourites folder; where it names none (Mono), it is Favorites in the
+		''' user's profile.
+		''' </summary>
+		Public Shared Function FavouritesFolder() As String
+			FavouritesFolder = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+			If FavouritesFolder.Length = 0 Then FavouritesFolder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Favorites")
+		End Function
+
 		Public Shared Sub LoadIE()
-			Dim FavouriteSS As String = BiQubic.IO.Path.AppendBackSlash(Environment.GetFolderPath(Environment.SpecialFolder.Favorites))
+			Dim FavouriteSS As String = BiQubic.IO.Path.AppendBackSlash(FavouritesFolder())
 			Dim FoundFavourites As New ArrayList
 			Dim Favourite As String
 			Dim Favourite2 As String

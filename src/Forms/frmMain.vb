@@ -56,7 +56,7 @@ Namespace Forms
             If LC.Core.Scanner.Favourites.Count = 0 Then
                 Me.cmdCheck.Enabled = False
                 MessageBox.Show("Your Internet Explorer favourites folder appears empty." + vbCrLf + vbCrLf + "IE Folder: " + _
-                                    Environment.GetFolderPath(Environment.SpecialFolder.Favorites), _
+                                    LC.Core.Scanner.FavouritesFolder(), _
                                     "No IE Favourites Found", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If

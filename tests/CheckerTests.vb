@@ -1,0 +1,158 @@
+Imports System.IO
+Imports System.Net
+
+''' <summary>
+''' Rescan, Check and Stop through the program's own classes, as frmMain joins them, with
+''' shortcuts in the favourites folder that point at a local server: "/missing" answers 404,
+''' "/slow" waits, any other path answers 200.
+''' </summary>
+Public Class CheckerTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = LC.Core.Scanner.FavouritesFolder()
+    Private ReadOnly Server As New HttpListener
+    Private ReadOnly Release As New Threading.ManualResetEvent(False)
+    Private ReadOnly Port As Integer = FreePort()
+
+    Public Sub New()
+        Assert.False(Directory.Exists(Folder), Folder + " already exists; the tests write their shortcuts there.")
+        Directory.CreateDirectory(Folder)
+        LC.Common.Forms.Main = New LC.Forms.frmMain
+        Server.Prefixes.Add(Link(""))
+        Server.Start()
+        Dim Listener As New Threading.Thread(AddressOf Serve)
+        Listener.IsBackground = True
+        Listener.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Release.Set()
+        For Each TI As LC.Core.ThreadInfo In LC.Core.Checker.Threads
+            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then TI.Thread.Join()
+        Next
+        Server.Close()
+        Directory.Delete(Folder, True)
+        LC.Common.Forms.Main.Dispose()
+        LC.Common.Settings.Connection.Threads = 10
+    End Sub
+
+    Private Function Link(ByVal Page As String) As String
+        Return "http://127.0.0.1:" & Port & "/" & Page
+    End Function
+
+    Private Shared Function FreePort() As Integer
+        Dim Socket As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        Socket.Start()
+        FreePort = CType(Socket.LocalEndpoint, IPEndPoint).Port
+        Socket.Stop()
+    End Function
+
+    Private Sub Serve()
+        Try
+            Do
+                Threading.ThreadPool.QueueUserWorkItem(AddressOf Answer, Server.GetContext())
+            Loop
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub Answer(ByVal State As Object)
+        Dim Context As HttpListenerContext = State
+        If Context.Request.Url.AbsolutePath = "/slow" Then
+            ' As the Stop button does, while a check waits on this link.
+            LC.Core.Checker.Abort = True
+            Release.WaitOne(5000)
+        End If
+        Context.Response.StatusCode = If(Context.Request.Url.AbsolutePath = "/missing", 404, 200)
+        Context.Response.Close()
+    End Sub
+
+    Private Function Shortcut(ByVal Name As String, ByVal Text As String) As String
+        Shortcut = Path.Combine(Folder, Name)
+        Directory.CreateDirectory(Path.GetDirectoryName(Shortcut))
+        File.WriteAllText(Shortcut, Text)
+    End Function
+
+    Private Function Shortcut(ByVal Name As String) As String
+        Return Shortcut(Name, "[InternetShortcut]" & vbCrLf & "URL=" & Link(Name) & vbCrLf)
+    End Function
+
+    ''' <summary>
+    ''' Rescan as cmdRescan_Click runs it, then Check as cmdCheck_Click does, waiting for the
+    ''' last worker threads and the timer's last tick.
+    ''' </summary>
+    Private Sub RescanAndCheck()
+        LC.Core.Scanner.LoadIE()
+        LC.Core.Scanner.UpdateGUI()
+        LC.Core.Checker.Start()
+        For Each TI As LC.Core.ThreadInfo In LC.Core.Checker.Threads
+            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then TI.Thread.Join()
+        Next
+        LC.Common.Forms.Main.tmrThreadStatus_Tick(Nothing, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub RescanFindsTheHttpShortcutsInEverySubfolderSorted()
+        Dim Main As LC.Forms.frmMain = LC.Common.Forms.Main
+        Dim Second As String = Shortcut("c.url", "[DEFAULT]" & vbCrLf & "BASEURL=http://127.0.0.1/base" & vbCrLf & _
+                                        "[internetshortcut]" & vbCrLf & "url=" & Link("c") & vbCrLf)
+        Dim Third As String = Shortcut(Path.Combine("sub", "b.url"))
+        Dim First As String = Shortcut("a.url")
+        Shortcut("d.url", "[InternetShortcut]" & vbCrLf & "URL=ftp://127.0.0.1/d" & vbCrLf)
+
+        LC.Core.Scanner.LoadIE()
+        LC.Core.Scanner.UpdateGUI()
+        Dim Found As New List(Of String)
+        For Each Item As LC.Core.FavouriteItem In LC.Core.Scanner.Favourites
+            Found.Add(Item.Filename & " " & Item.URL)
+        Next
+        Assert.Equal({First & " " & Link("a.url"), Second & " " & Link("c"), Third & " " & Link(Path.Combine("sub", "b.url"))}, Found)
+        Assert.Equal("3", Main.labTotalLinks.Text)
+        Assert.True(Main.cmdCheck.Enabled)
+
+        For Each Name As String In Directory.GetFiles(Folder, "*.url", SearchOption.AllDirectories)
+            File.Delete(Name)
+        Next
+        LC.Core.Scanner.LoadIE()
+        LC.Core.Scanner.UpdateGUI()
+        Assert.Equal("0", Main.labTotalLinks.Text)
+        Assert.False(Main.cmdCheck.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CheckListsTheFailingLinksAndChecksAgainFromZero()
+        Dim Main As LC.Forms.frmMain = LC.Common.Forms.Main
+        Dim Refused As String = "http://127.0.0.1:" & FreePort() & "/"
+        LC.Common.Settings.Connection.Threads = 2
+        Shortcut("a.url")
+        Shortcut("b.url", "[InternetShortcut]" & vbCrLf & "URL=" & Link("missing") & vbCrLf)
+        Shortcut("c.url", "[InternetShortcut]" & vbCrLf & "URL=" & Refused & vbCrLf)
+
+        RescanAndCheck()
+        Dim Results As New Dictionary(Of String, String)
+        For Each Item As System.Windows.Forms.ListViewItem In Main.lvwResults.Items
+            Results.Add(Item.SubItems(1).Text, Item.SubItems(2).Text)
+        Next
+        Assert.Equal(2, Results.Count)
+        Assert.Equal("(404) Not Found.", Results(Link("missing")))
+        Assert.NotEqual("", Results(Refused))
+        Assert.Equal(3, Main.prgProgress.Value)
+
+        RescanAndCheck()
+        Assert.Equal(3, LC.Core.Checker.CheckCount)
+        Assert.Equal(2, Main.lvwThreads.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsTheCheckWhileALinkIsWaiting()
+        LC.Common.Settings.Connection.Threads = 2
+        For Each Name As String In {"a.url", "b.url", "c.url"}
+            Shortcut(Name, "[InternetShortcut]" & vbCrLf & "URL=" & Link("slow") & vbCrLf)
+        Next
+
+        LC.Core.Scanner.LoadIE()
+        LC.Core.Scanner.UpdateGUI()
+        LC.Core.Checker.Start()
+        Assert.Equal(0, LC.Core.Checker.CheckCount)
+    End Sub
+End Class

@@ -27,9 +27,7 @@ Public Class CheckerTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Release.Set()
-        For Each TI As LC.Core.ThreadInfo In LC.Core.Checker.Threads
-            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then TI.Thread.Join()
-        Next
+        JoinCheckerThreads()
         Server.Close()
         Directory.Delete(Folder, True)
         LC.Common.Forms.Main.Dispose()
@@ -74,8 +72,18 @@ Public Class CheckerTests
     End Function
 
     Private Function Shortcut(ByVal Name As String) As String
-        Return Shortcut(Name, "[InternetShortcut]" & vbCrLf & "URL=" & Link(Name) & vbCrLf)
+        Return Shortcut(Name, ShortcutText(Link(Name)))
     End Function
+
+    Private Shared Function ShortcutText(ByVal URL As String) As String
+        Return "[InternetShortcut]" & vbCrLf & "URL=" & URL & vbCrLf
+    End Function
+
+    Private Shared Sub JoinCheckerThreads()
+        For Each TI As LC.Core.ThreadInfo In LC.Core.Checker.Threads
+            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then TI.Thread.Join()
+        Next
+    End Sub
 
     ''' <summary>
     ''' Rescan as cmdRescan_Click runs it, then Check as cmdCheck_Click does, waiting for the
@@ -85,9 +93,7 @@ Public Class CheckerTests
         LC.Core.Scanner.LoadIE()
         LC.Core.Scanner.UpdateGUI()
         LC.Core.Checker.Start()
-        For Each TI As LC.Core.ThreadInfo In LC.Core.Checker.Threads
-            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then TI.Thread.Join()
-        Next
+        JoinCheckerThreads()
         LC.Common.Forms.Main.tmrThreadStatus_Tick(Nothing, Nothing)
     End Sub
 
@@ -98,7 +104,7 @@ Public Class CheckerTests
                                         "[internetshortcut]" & vbCrLf & "url=" & Link("c") & vbCrLf)
         Dim Third As String = Shortcut(Path.Combine("sub", "b.url"))
         Dim First As String = Shortcut("a.url")
-        Shortcut("d.url", "[InternetShortcut]" & vbCrLf & "URL=ftp://127.0.0.1/d" & vbCrLf)
+        Shortcut("d.url", ShortcutText("ftp://127.0.0.1/d"))
 
         LC.Core.Scanner.LoadIE()
         LC.Core.Scanner.UpdateGUI()
@@ -125,8 +131,8 @@ Public Class CheckerTests
         Dim Refused As String = "http://127.0.0.1:" & FreePort() & "/"
         LC.Common.Settings.Connection.Threads = 2
         Shortcut("a.url")
-        Shortcut("b.url", "[InternetShortcut]" & vbCrLf & "URL=" & Link("missing") & vbCrLf)
-        Shortcut("c.url", "[InternetShortcut]" & vbCrLf & "URL=" & Refused & vbCrLf)
+        Shortcut("b.url", ShortcutText(Link("missing")))
+        Shortcut("c.url", ShortcutText(Refused))
 
         RescanAndCheck()
         Dim Results As New Dictionary(Of String, String)
@@ -147,7 +153,7 @@ Public Class CheckerTests
     Public Sub StopEndsTheCheckWhileALinkIsWaiting()
         LC.Common.Settings.Connection.Threads = 2
         For Each Name As String In {"a.url", "b.url", "c.url"}
-            Shortcut(Name, "[InternetShortcut]" & vbCrLf & "URL=" & Link("slow") & vbCrLf)
+            Shortcut(Name, ShortcutText(Link("slow")))
         Next
 
         LC.Core.Scanner.LoadIE()

@@ -79,10 +79,29 @@ Public Class CheckerTests
         Return "[InternetShortcut]" & vbCrLf & "URL=" & URL & vbCrLf
     End Function
 
+    ''' <summary>
+    ''' Handles the form's messages while it waits, as a worker may be adding its result there.
+    ''' </summary>
     Private Shared Sub JoinCheckerThreads()
         For Each TI As LC.Core.ThreadInfo In LC.Core.Checker.Threads
-            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then TI.Thread.Join()
+            If TI.Thread.ThreadState <> Threading.ThreadState.Unstarted Then
+                Do Until TI.Thread.Join(10)
+                    System.Windows.Forms.Application.DoEvents()
+                Loop
+            End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Answers one request with the headers and the start of the body, then resets the connection.
+    ''' </summary>
+    Private Shared Sub ResetWhileSending(ByVal State As Object)
+        Dim Client As Sockets.Socket = CType(State, Sockets.TcpListener).AcceptSocket()
+        Client.Receive(New Byte(4095) {})
+        Client.Send(Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 100" & vbCrLf & vbCrLf & "ab"))
+        Threading.Thread.Sleep(300)
+        Client.LingerState = New Sockets.LingerOption(True, 0)
+        Client.Close()
     End Sub
 
     ''' <summary>
@@ -133,20 +152,36 @@ Public Class CheckerTests
         Shortcut("a.url")
         Shortcut("b.url", ShortcutText(Link("missing")))
         Shortcut("c.url", ShortcutText(Refused))
+        Shortcut("d.url", ShortcutText("http://a b/"))
+        ' As on a shown form, the list's handle belongs to this thread, and a row added from a
+        ' worker thread throws.
+        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = True
+        Assert.NotEqual(IntPtr.Zero, Main.lvwResults.Handle)
 
         RescanAndCheck()
         Dim Results As New Dictionary(Of String, String)
         For Each Item As System.Windows.Forms.ListViewItem In Main.lvwResults.Items
             Results.Add(Item.SubItems(1).Text, Item.SubItems(2).Text)
         Next
-        Assert.Equal(2, Results.Count)
+        Assert.Equal(3, Results.Count)
         Assert.Equal("(404) Not Found.", Results(Link("missing")))
         Assert.NotEqual("", Results(Refused))
-        Assert.Equal(3, Main.prgProgress.Value)
+        Assert.NotEqual("", Results("http://a b/"))
+        Assert.Equal(4, Main.prgProgress.Value)
 
         RescanAndCheck()
-        Assert.Equal(3, LC.Core.Checker.CheckCount)
+        Assert.Equal(4, LC.Core.Checker.CheckCount)
         Assert.Equal(2, Main.lvwThreads.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ALinkWhoseBodyBreaksOffFails()
+        Dim Broken As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        Broken.Start()
+        Threading.ThreadPool.QueueUserWorkItem(AddressOf ResetWhileSending, Broken)
+
+        Assert.NotEqual("", LC.Core.Checker.SendRequest("http://127.0.0.1:" & CType(Broken.LocalEndpoint, IPEndPoint).Port & "/"))
+        Broken.Stop()
     End Sub
 
     <Fact>

@@ -102,25 +102,39 @@ Namespace Core
 		''' server-error prefix, e.g. "(404) Not Found.".
 		''' </summary>
 		Public Shared Function SendRequest(ByVal URL As String) As String
-			Dim FR As WebRequest = WebRequest.Create(URL)
+			Dim FR As WebRequest
 			Dim Response As HttpWebResponse
 
 			Try
+				FR = WebRequest.Create(URL)
 				Response = FR.GetResponse()
 			Catch ex As Exception
 				Return ex.Message.Replace("The remote server returned an error:", "").Trim
 			End Try
 
-			Dim RS As New StreamReader(Response.GetResponseStream)
-			Dim Line As String = RS.ReadLine
+			Try
+				Dim RS As New StreamReader(Response.GetResponseStream)
+				Dim Line As String = RS.ReadLine
 
-			RS.Close()
-			Response.Close()
+				RS.Close()
+			Catch ex As Exception
+				Return ex.Message
+			Finally
+				Response.Close()
+			End Try
 
 			Return ""
 		End Function
 
+		''' <summary>
+		''' Called from the worker threads; the row is added on the thread that owns the list.
+		''' </summary>
 		Public Shared Sub AddResult(ByVal Favourite As FavouriteItem, ByVal Result As String)
+			If Common.Forms.Main.lvwResults.InvokeRequired Then
+				Common.Forms.Main.lvwResults.Invoke(New Action(Of FavouriteItem, String)(AddressOf AddResult), Favourite, Result)
+				Return
+			End If
+
 			Dim Item As New ListViewItem(Path.GetFileNameWithoutExtension(Favourite.Filename))
 
 			Item.SubItems.Add(Favourite.URL)
@@ -145,9 +159,13 @@ Namespace Core
 			Dim Result As String
 			Dim TI As ThreadInfo
 			For Each Favourite As FavouriteItem In Scanner.Favourites
-				If Favourite.Assigned = False Then
-					Favourite.Assigned = True
-					FilesChecked = True
+				SyncLock Favourite
+					If Favourite.Assigned = False Then
+						Favourite.Assigned = True
+						FilesChecked = True
+					End If
+				End SyncLock
+				If FilesChecked Then
 					For Each ThreadItem As ThreadInfo In Checker.Threads
 						If ThreadItem.Thread Is Threading.Thread.CurrentThread Then
 							ThreadItem.Status = "Checking"
@@ -172,7 +190,7 @@ Namespace Core
 							TI = ThreadItem
 						End If
 					Next
-					Checker.CheckCount += 1
+					Threading.Interlocked.Increment(Checker.CheckCount)
 					Exit For
 				End If
 			Next

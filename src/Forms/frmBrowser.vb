@@ -13,7 +13,7 @@ Public Class frmBrowser
     ''' inside the form.
     ''' </summary>
     Private Sub frmBrowser_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
-        e.Graphics.DrawRectangle(New Pen(Color.Black), 0, 0, Me.Width - 1, Me.Height - 1)
+        e.Graphics.DrawRectangle(Pens.Black, 0, 0, Me.Width - 1, Me.Height - 1)
     End Sub
 
     ''' <summary>

@@ -13,7 +13,6 @@ Namespace Core
 		''' been claimed or Abort becomes True.
 		''' </summary>
 		Public Shared Sub Start()
-			Dim Done As Boolean = False
 			AllFavesChecked = False
 			Abort = False
 			CheckCount = 0
@@ -42,8 +41,6 @@ Namespace Core
 				Else
 					Try
 						If TI.Thread.ThreadState = Threading.ThreadState.Stopped Then
-							Dim NewThread As New Threader
-
 							TI.Thread = New Threading.Thread(AddressOf Core.Threader.Check)
 							TI.Thread.Name = "Link Checker Thread"
 							TI.Thread.Priority = Threading.ThreadPriority.BelowNormal
@@ -64,27 +61,19 @@ Namespace Core
 		''' to 9.
 		''' </summary>
 		Private Shared Sub SetupThreads()
-			Dim ThreadCount As Integer
-			Dim ThreadLoop As Integer = 0
 			Dim I As Integer
-			Dim T As ThreadInfo
-			For Each T In Threads
-				T = Nothing
-			Next
 			Threads.Clear()
 			Common.Forms.Main.lvwThreads.Items.Clear()
 
 			For I = 1 To Common.Settings.Connection.Threads
-				Dim NewThread As New Threader
 				Dim NewTI As New ThreadInfo
 				Dim Item As New ListViewItem
 
-				ThreadCount += 1
 				NewTI.Thread = New Threading.Thread(AddressOf Core.Threader.Check)
-				NewTI.Thread.Name = "Link Checker Thread #" + ThreadCount.ToString
+				NewTI.Thread.Name = "Link Checker Thread #" + I.ToString
 				NewTI.Thread.Priority = Threading.ThreadPriority.BelowNormal
 
-				Item.Text = ThreadCount.ToString
+				Item.Text = I.ToString
 				Item.SubItems.Add("")
 				Item.SubItems.Add("Idle")
 				Common.Forms.Main.lvwThreads.Items.Add(Item)
@@ -93,7 +82,6 @@ Namespace Core
 				NewTI.Status = "Idle"
 
 				Threads.Add(NewTI)
-				ThreadLoop += 1
 			Next
 		End Sub
 
@@ -114,7 +102,7 @@ Namespace Core
 
 			Try
 				Dim RS As New StreamReader(Response.GetResponseStream)
-				Dim Line As String = RS.ReadLine
+				RS.ReadLine()
 
 				RS.Close()
 			Catch ex As Exception
@@ -157,7 +145,6 @@ Namespace Core
 		Public Shared Sub Check()
 			Dim FilesChecked As Boolean = False
 			Dim Result As String
-			Dim TI As ThreadInfo
 			For Each Favourite As FavouriteItem In Scanner.Favourites
 				SyncLock Favourite
 					If Favourite.Assigned = False Then
@@ -170,8 +157,6 @@ Namespace Core
 						If ThreadItem.Thread Is Threading.Thread.CurrentThread Then
 							ThreadItem.Status = "Checking"
 							ThreadItem.URL = Favourite.URL
-
-							TI = ThreadItem
 						End If
 					Next
 
@@ -186,8 +171,6 @@ Namespace Core
 						If ThreadItem.Thread Is Threading.Thread.CurrentThread Then
 							ThreadItem.Status = "Done"
 							ThreadItem.URL = Favourite.URL
-
-							TI = ThreadItem
 						End If
 					Next
 					Threading.Interlocked.Increment(Checker.CheckCount)

@@ -43,8 +43,6 @@ Namespace Forms
         End Sub
 
         Private Sub cmdRescan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRescan.Click
-            Dim li As New ArrayList(1024)
-
             Common.GUI.EnableControls(False)
             LC.Core.Scanner.LoadIE()
 

@@ -2,9 +2,7 @@ Namespace Forms
 Public Class frmBrowser
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
-            Dim Result As System.Windows.Forms.CreateParams = BiQubic.GUI.Common.GetCreateParamsForDropShadow(MyBase.CreateParams)
-
-            Return Result
+            Return BiQubic.GUI.Common.GetCreateParamsForDropShadow(MyBase.CreateParams)
         End Get
     End Property
 

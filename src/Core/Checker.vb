@@ -214,20 +214,20 @@ Namespace Core
 		End Function
 
 		Public Shared Sub LoadIE()
-			Dim FavouriteSS As String = BiQubic.IO.Path.AppendBackSlash(FavouritesFolder())
-			Dim FoundFavourites As New ArrayList
+			Dim Folder As String = BiQubic.IO.Path.AppendBackSlash(FavouritesFolder())
+			Dim FoundFavourites As ArrayList
 			Dim Favourite As String
-			Dim Favourite2 As String
+			Dim URL As String
 			Dim Item As FavouriteItem
 
 			Favourites.Clear()
 			Common.Forms.Main.labTotalLinks.Text = "Scanning..."
-			FoundFavourites = BiQubic.IO.Path.RecurseDirectory(FavouriteSS, "*.url")
+			FoundFavourites = BiQubic.IO.Path.RecurseDirectory(Folder, "*.url")
 			FoundFavourites.Sort()
 			For Each Favourite In FoundFavourites
-				Favourite2 = BiQubic.IO.File.INI.ReadString("InternetShortcut", "URL", "", Favourite)
-				If Favourite2.Length > 0 AndAlso Favourite2.ToLower.StartsWith("http://") Then
-					Item = New FavouriteItem(Favourite, Favourite2)
+				URL = BiQubic.IO.File.INI.ReadString("InternetShortcut", "URL", "", Favourite)
+				If URL.Length > 0 AndAlso URL.ToLower.StartsWith("http://") Then
+					Item = New FavouriteItem(Favourite, URL)
 					Favourites.Add(Item)
 				End If
 			Next
